@@ -1,0 +1,14 @@
+Public Class frmFirstForm
+
+    ''' <summary>
+    ''' The Handles clause, not the method name, wires this to btnShowSecondForm.
+    ''' </summary>
+    Private Sub brnShowFirstForm_Click(sender As Object, e As EventArgs) Handles btnShowSecondForm.Click
+        frmSecondForm.Show() 'show second form
+
+    End Sub
+
+    Private Sub btnShowThirdForm_Click(sender As Object, e As EventArgs) Handles btnShowThirdForm.Click
+        frmThirdForm.Show() 'show third form 
+    End Sub
+End Class
