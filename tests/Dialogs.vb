@@ -57,9 +57,14 @@ Friend Module Dialogs
         Press(dialog, button)
     End Sub
 
-    ''' <summary>The text that a message box shows.</summary>
-    Function Said(box As Form) As String
-        Return CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
+    ''' <summary>Runs act, reads the message box that it opens and presses the box's OK.</summary>
+    Function MessageOf(act As Action) As String
+        Dim message As String = Nothing
+        Answering(Sub(box)
+                      message = CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
+                      Press(box, "OK")
+                  End Sub, act)
+        Return message
     End Function
 
     ''' <summary>Raises an event as Windows Forms does when the user acts: through its protected On method.</summary>

@@ -25,12 +25,7 @@ Public Class Exercise1801Tests
         Dim source = Path.Combine(Folder, "report.txt")
         File.WriteAllText(source, "the report")
         form.txtSource.Text = source
-        Dim message As String = Nothing
-        Answering(Sub(box)
-                      message = Said(box)
-                      Press(box, "OK")
-                  End Sub, Sub() form.btnCreateBackup.PerformClick())
-        Assert.Equal("The back-up of the file has been made.", message)
+        Assert.Equal("The back-up of the file has been made.", MessageOf(Sub() form.btnCreateBackup.PerformClick()))
         Assert.Equal("the report", File.ReadAllText(Path.Combine(Folder, "report.BAK")))
         form.Close()
     End Sub
@@ -39,12 +34,7 @@ Public Class Exercise1801Tests
     Public Sub CreateBackupWithNoSourceSaysSoAndCopiesNothing()
         Dim before = Directory.GetFiles(Folder).Length
         form.txtSource.Text = ""
-        Dim message As String = Nothing
-        Answering(Sub(box)
-                      message = Said(box)
-                      Press(box, "OK")
-                  End Sub, Sub() form.btnCreateBackup.PerformClick())
-        Assert.Equal("No file was specified.", message)
+        Assert.Equal("No file was specified.", MessageOf(Sub() form.btnCreateBackup.PerformClick()))
         Assert.Equal(before, Directory.GetFiles(Folder).Length)
         form.Close()
     End Sub
