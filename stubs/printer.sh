@@ -8,7 +8,11 @@ if [ ! -x /usr/sbin/cupsd ] || [ ! -e /usr/lib/cups/backend/cups-pdf ]; then
   apt-get update -qq
   DEBIAN_FRONTEND=noninteractive apt-get install -y -qq --no-install-recommends cups printer-driver-cups-pdf
 fi
-pgrep -x cupsd >/dev/null || /usr/sbin/cupsd
-for _ in $(seq 50); do lpstat -r >/dev/null 2>&1 && break; sleep 0.2; done
+# A cupsd that is still shutting down (left from an earlier session) is waited out, then started anew.
+for _ in $(seq 50); do
+  lpstat -r 2>/dev/null | grep -qx "scheduler is running" && break
+  pgrep -x cupsd >/dev/null || /usr/sbin/cupsd
+  sleep 0.2
+done
 lpadmin -p PDF -E -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd
 lpadmin -d PDF
