@@ -116,10 +116,7 @@ Public Class PictureViewerTests
     Public Sub SaveAsCancelWritesNoFile()
         Dim file = Path.Combine(Folder, "cancelled.png")
         Using form = Start(Picture("not saved.png", Color.Red))
-            Answering(Sub(dialog)
-                          Find(Of ComboBox)(dialog, Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
-                          Press(dialog, "Cancel")
-                      End Sub, Sub() form.SaveButton.PerformClick())
+            Answering(Sub(dialog) ChooseFile(dialog, file, "Cancel"), Sub() form.SaveButton.PerformClick())
         End Using
         Assert.False(IO.File.Exists(file))
     End Sub
