@@ -1,7 +1,7 @@
 ' Stand-in for the image calls of My.Computer.Clipboard, compiled into PictureViewer only.
 ' Under Mono, after SetImage the system clipboard answers ContainsImage True but GetImage gives
-' Nothing, so Paste lost the copied picture. This keeps the copied image for GetImage and still
-' hands it on to the system clipboard.
+' Nothing, so Paste lost the copied picture. This keeps the copied image, gives a new copy of it
+' on each GetImage as the system clipboard does, and still hands it on to the system clipboard.
 Namespace My
 
     Partial Friend Class MyComputer
@@ -28,7 +28,7 @@ Namespace My
             End Function
 
             Public Function GetImage() As Image
-                Return If(System.Windows.Forms.Clipboard.GetImage(), copied)
+                Return If(System.Windows.Forms.Clipboard.GetImage(), CType(copied?.Clone(), Image))
             End Function
 
         End Class

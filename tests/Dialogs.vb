@@ -12,13 +12,13 @@ Friend Module Dialogs
 
     Friend ReadOnly Folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "vbforms-tests", Guid.NewGuid().ToString())).FullName
 
-    ''' <summary>Runs act; the first modal dialog that opens meanwhile is handed to answer.</summary>
-    Sub Answering(answer As Action(Of Form), act As Action)
+    ''' <summary>Runs act; the first modal dialog that opens meanwhile, of the given kind if any, is handed to answer.</summary>
+    Sub Answering(answer As Action(Of Form), act As Action, Optional kind As String = Nothing)
         Dim failure As Exception = Nothing
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick,
             Sub()
-                Dim dialog = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Modal AndAlso f.Visible)
+                Dim dialog = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso (kind Is Nothing OrElse f.GetType().Name = kind))
                 If dialog Is Nothing Then Return
                 timer.Stop()
                 Try
@@ -47,8 +47,23 @@ Friend Module Dialogs
         Return Nothing
     End Function
 
+    ''' <summary>
+    ''' Presses a dialog's button. Mono's file dialog draws picture thumbnails on a thread of its own
+    ''' that, inside a lock, waits for this thread; closing the dialog takes that lock too. So the
+    ''' lock is taken here first, as soon as the thread is out of it.
+    ''' </summary>
     Sub Press(dialog As Form, text As String)
-        Find(Of Button)(dialog, Function(b) b.Text = text).PerformClick()
+        Dim view = Find(Of Control)(dialog, Function(c) c.GetType().Name = "MWFFileView")
+        Dim thumbnails = view?.GetType().GetField("thumbCreator", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(view)
+        Dim thumbnailLock = If(thumbnails?.GetType().GetField("lockobject", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(thumbnails), New Object)
+        Do Until Threading.Monitor.TryEnter(thumbnailLock)
+            Application.DoEvents()
+        Loop
+        Try
+            Find(Of Button)(dialog, Function(b) b.Text = text).PerformClick()
+        Finally
+            Threading.Monitor.Exit(thumbnailLock)
+        End Try
     End Sub
 
     ''' <summary>Types a path into a file dialog's "File name:" box and presses its button.</summary>
@@ -63,7 +78,7 @@ Friend Module Dialogs
         Answering(Sub(box)
                       message = CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
                       Press(box, "OK")
-                  End Sub, act)
+                  End Sub, act, "MessageBoxForm")
         Return message
     End Function
 

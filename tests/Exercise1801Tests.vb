@@ -27,6 +27,9 @@ Public Class Exercise1801Tests
         form.txtSource.Text = source
         Assert.Equal("The back-up of the file has been made.", MessageOf(Sub() form.btnCreateBackup.PerformClick()))
         Assert.Equal("the report", File.ReadAllText(Path.Combine(Folder, "report.BAK")))
+        File.WriteAllText(source, "changed")
+        Assert.StartsWith("The back-up of the file could not be made. ", MessageOf(Sub() form.btnCreateBackup.PerformClick()))
+        Assert.Equal("the report", File.ReadAllText(Path.Combine(Folder, "report.BAK")))
         form.Close()
     End Sub
 

@@ -40,9 +40,12 @@ Public Class PictureViewerPrintTests
     End Sub
 
     <Fact>
-    Public Sub PrintOutWithOkPrintsOnePageWithThePicture()
+    Public Sub PrintOutWithOkPrintsOnePageWithThePictureAPastedOneToo()
         Dim before = Pdfs()
         Using form = Start(Picture("printed.png", Color.Red))
+            form.Copybutton.PerformClick()
+            form.ClearButton.PerformClick()
+            form.PasteButton.PerformClick()
             Answering(Sub(dialog) Press(dialog, "OK"), Sub() form.PrintButton.PerformClick())
         End Using
         Dim page = Assert.Single(PrintedPages(before))
@@ -62,7 +65,7 @@ Public Class PictureViewerPrintTests
     End Sub
 
     <Fact>
-    Public Sub PreviewShowsThePageOfThePathBoxFile()
+    Public Sub PreviewShowsThePageWithThePicture()
         Dim shown As Bitmap = Nothing
         Using form = Start(Picture("previewed.png", Color.Red))
             Answering(Sub(dialog)

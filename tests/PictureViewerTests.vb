@@ -38,6 +38,12 @@ Public Class PictureViewerTests
         Return file
     End Function
 
+    Private Shared Function NotAPicture() As String
+        Dim file = Path.Combine(Folder, "not a picture.txt")
+        IO.File.WriteAllText(file, "text")
+        Return file
+    End Function
+
     Friend Shared Sub AssertShows(form As Form1, colour As Color, path As String)
         Dim image = CType(form.PictureBox1.Image, Bitmap)
         Assert.Equal(colour.ToArgb(), image.GetPixel(20, 15).ToArgb())
@@ -58,6 +64,9 @@ Public Class PictureViewerTests
         Dim file = Picture("shown.png", Color.Blue)
         Using form = Start()
             Answering(Sub(dialog) ChooseFile(dialog, file, "Open"), Sub() form.ShowButton.PerformClick())
+            AssertShows(form, Color.Blue, file)
+            Dim text = NotAPicture()
+            Assert.Equal(text & " is not a picture.", MessageOf(Sub() Answering(Sub(dialog) ChooseFile(dialog, text, "Open"), Sub() form.ShowButton.PerformClick())))
             AssertShows(form, Color.Blue, file)
         End Using
     End Sub
@@ -113,10 +122,12 @@ Public Class PictureViewerTests
     End Sub
 
     <Fact>
-    Public Sub SaveAsCancelWritesNoFile()
+    Public Sub SaveAsCancelOrWithNoPictureWritesNoFile()
         Dim file = Path.Combine(Folder, "cancelled.png")
         Using form = Start(Picture("not saved.png", Color.Red))
             Answering(Sub(dialog) ChooseFile(dialog, file, "Cancel"), Sub() form.SaveButton.PerformClick())
+            form.ClearButton.PerformClick()
+            Answering(Sub(dialog) ChooseFile(dialog, file, "Save"), Sub() form.SaveButton.PerformClick())
         End Using
         Assert.False(IO.File.Exists(file))
     End Sub
@@ -124,11 +135,19 @@ Public Class PictureViewerTests
     <Fact>
     Public Sub DroppingAFileOnThePictureBoxOrTheFormShowsIt()
         Using form = Start()
+            Dim drop = Sub(target As Control, file As String) Raise(target, "OnDragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, {file}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.None))
             For Each target As Control In {form.PictureBox1, form}
                 Dim file = Picture("dropped on " & target.Name & ".png", Color.Orange)
-                Raise(target, "OnDragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, {file}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.None))
+                drop(target, file)
                 AssertShows(form, Color.Orange, file)
             Next
+            ' The dropped picture and its path stay when Show a Picture is cancelled or a file that is no picture is dropped.
+            Dim shown = form.TextBox1.Text
+            Answering(Sub(dialog) Press(dialog, "Cancel"), Sub() form.ShowButton.PerformClick())
+            AssertShows(form, Color.Orange, shown)
+            Dim text = NotAPicture()
+            Assert.Equal(text & " is not a picture.", MessageOf(Sub() drop(form, text)))
+            AssertShows(form, Color.Orange, shown)
         End Using
     End Sub
 

@@ -25,13 +25,19 @@ Public Class MainForm
             Exit Sub
         End If
 
-        ' Keeps all but the last three characters, so "C:\docs\report.txt" becomes
+        ' Drops the extension but keeps its dot, so "C:\docs\report.txt" becomes
         ' "C:\docs\report." and then "C:\docs\report.BAK".
-        Destination = Strings.Left(Source, Source.Length - 3) ' Destinatino = Remove last 3 letter from Source file path
+        Destination = System.IO.Path.ChangeExtension(Source, ".") ' Destinatino = Source file path up to the dot of its extension
         Destination += "BAK" ' Destination ends with BAK extantion
 
-        ' Without an overwrite flag, File.Copy throws if the backup file already exists.
-        System.IO.File.Copy(txtSource.Text, Destination) ' copy the original file and save as Backup with last 3 string with BAK
+        ' Without an overwrite flag, File.Copy throws if the backup file already exists, and it
+        ' throws if the source file does not; the message then says why, and no backup is made.
+        Try
+            System.IO.File.Copy(txtSource.Text, Destination) ' copy the original file and save as Backup with BAK extension
+        Catch ex As System.IO.IOException
+            MessageBox.Show("The back-up of the file could not be made. " & ex.Message)
+            Exit Sub
+        End Try
 
         MessageBox.Show("The back-up of the file has been made.")
     End Sub

@@ -33,9 +33,14 @@ Public Class Form1
         '  ダイアログボックスの中でOKボタン(Choice開始)を押すか、押さないかで分岐
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
             '  OKボタンが押された場合
-            PictureBox1.Load(OpenFileDialog1.FileName)
+            Try
+                PictureBox1.Load(OpenFileDialog1.FileName)
+                TextBox1.Text = OpenFileDialog1.FileName
+            Catch ex As OutOfMemoryException
+                ' GDI+ reports a file that holds no picture as out of memory; the picture shown stays.
+                MessageBox.Show(OpenFileDialog1.FileName & " is not a picture.")
+            End Try
         End If
-        TextBox1.Text = OpenFileDialog1.FileName
     End Sub
 
     '  クリックすると画像を消去する
@@ -98,12 +103,13 @@ Public Class Form1
     'イベントハンドラを作成していく
     Private Sub PrintDocument1_PrintPage_1(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         '画像を読み込む
-        Dim data As Image = Image.FromFile(TextBox1.Text)
+        Dim data As Image = PictureBox1.Image
 
-        ' This reads the file named in TextBox1 again, so printing and preview need that box to
-        ' hold a path to a readable image. The image is drawn at the top-left of the page at its
-        ' own size.
-        e.Graphics.DrawImage(Image.FromFile(TextBox1.Text), 0, 0)
+        ' The picture shown in PictureBox1, a pasted one too, is drawn at the top-left of the
+        ' page at its own size. With no picture shown the page stays blank.
+        If data IsNot Nothing Then
+            e.Graphics.DrawImage(data, 0, 0)
+        End If
 
         '印刷するものが無くなったよっていう手続き処理
         e.HasMorePages = False  'もう印刷物は無いよ！
@@ -123,11 +129,24 @@ Public Class Form1
     '  ファイルのドラッグ後の発生処理
     Private Sub PictureBox1_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles PictureBox1.DragDrop, MyBase.DragDrop
         Dim dropFiles As String() = CType(e.Data.GetData(DataFormats.FileDrop), String())
+        Dim shownPath As String = Me.TextBox1.Text
         ' A drop carries an array of paths; when several files are dropped, only the first is
         ' used.
         Me.TextBox1.Text = dropFiles(0)
-        ' Image.FromFile keeps the file open for as long as the image is alive.
-        PictureBox1.Image = Image.FromFile(TextBox1.Text)
+        ' Image.FromFile keeps the file open for as long as the image is alive, so the picture
+        ' shown before is disposed once the new one replaces it.
+        Dim shown As Image = PictureBox1.Image
+        Try
+            PictureBox1.Image = Image.FromFile(TextBox1.Text)
+        Catch ex As OutOfMemoryException
+            ' GDI+ reports a file that holds no picture as out of memory; the picture shown stays.
+            MessageBox.Show(TextBox1.Text & " is not a picture.")
+            Me.TextBox1.Text = shownPath
+            Exit Sub
+        End Try
+        If shown IsNot Nothing Then
+            shown.Dispose()
+        End If
     End Sub
 
     '  ダブルクリックに対してクリップボードへ画像をコピーする
@@ -172,6 +191,10 @@ Public Class Form1
 
     '    Saveボタンをクリックした場合
     Private Sub SaveButton_Click(sender As Object, e As EventArgs) Handles SaveButton.Click
+        ' With no picture shown there is nothing to save, as with the copies.
+        If PictureBox1.Image Is Nothing Then
+            Exit Sub
+        End If
 
         Dim stream As IO.Stream
         Dim save As New SaveFileDialog()
