@@ -1,9 +1,6 @@
 Public Class frmFirstForm
 
-    ''' <summary>
-    ''' The Handles clause, not the method name, wires this to btnShowSecondForm.
-    ''' </summary>
-    Private Sub brnShowFirstForm_Click(sender As Object, e As EventArgs) Handles btnShowSecondForm.Click
+    Private Sub btnShowSecondForm_Click(sender As Object, e As EventArgs) Handles btnShowSecondForm.Click
         frmSecondForm.Show() 'show second form
 
     End Sub
