@@ -101,7 +101,7 @@ Public Class Form1
 
 
     'イベントハンドラを作成していく
-    Private Sub PrintDocument1_PrintPage_1(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+    Private Sub PrintDocument1_PrintPage(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         '画像を読み込む
         Dim data As Image = PictureBox1.Image
 
