@@ -21,7 +21,7 @@ Public Class Form1
         '  右クリックメニューを有効にする
         PictureBox1.ContextMenuStrip = Me.ContextMenuStrip1
         '  ひとまず、ファイル名を表示しておく
-        TextBox1.Text = Command.Trim(Chr(34))
+        TextBox1.Text = Command.Trim(ControlChars.Quote)
         '  ひとまず、画像を表示しておく
         PictureBox1.ImageLocation = TextBox1.Text
     End Sub
@@ -210,7 +210,7 @@ Public Class Form1
             Exit Sub
         End If
         '   ダイアログで選択されたファイルをストリームに関連づける
-        stream = CType(save.OpenFile(), IO.FileStream)
+        stream = save.OpenFile()
 
         '　ファイル指定がされているか判定
         If (save.FileName <> "") Then
